@@ -348,6 +348,22 @@ Partial Public Class Form1
 
     End Sub
 
+    Private Sub Feed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Feed.Click
+
+    End Sub
+
+    Private Sub Fireball_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fireball.Tick
+
+    End Sub
+
+    Private Sub PictureBox3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox3.Click
+
+    End Sub
+
+    Private Sub Timer6_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer6.Tick
+
+    End Sub
+
     Private Sub AxWindowsMediaPlayer1_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AxWindowsMediaPlayer1.Enter
 
     End Sub
