@@ -135,7 +135,6 @@ Public Class GameTests
             Assert.True(f.PictureBox1.Visible AndAlso f.Player1.Visible AndAlso f.Player2.Visible)
             Assert.False(f.Restart.Visible OrElse f.Feed.Visible OrElse f.EnRace.Visible OrElse f.Life.Visible)
             TwoPlayer(f, "Human Warrior", "Human Warrior", "Human Warrior", "Human Warrior", "Human Warrior", "Human Warrior")
-            f.Label9.Text = "Dead"
             f.Label11.Text = "Dead"
             SetFighters(f, 100, 2)
             Round(f, f.at1, f.at1)
