@@ -34,8 +34,7 @@ xt:         Feed.Text = "The round is tied. "
                 Life.Text = Life.Text - 3
                 Feed.Text = Feed.Text + "Your Ogre trips and becomes injured."
             End If
-            If Enclass.Text = "Spellsword" Then
-            ElseIf Hero1b.Text = "Spellsword" Then
+            If Hero1b.Text = "Spellsword" Then
                 Dim spell As Integer
                 Randomize()
                 ' Rnd returns at least 0 and below 1, so this yields 1, 2 or 3 with equal chance.
@@ -50,10 +49,10 @@ xt:         Feed.Text = "The round is tied. "
                         Feed.Text = Feed.Text + "Enemy character completely resisted the magical attack."
                     ElseIf EnRace.Text = "Elf" Then
                         Enlife.Text = Enlife.Text + 1
-                        Feed.Text = Feed.Text + "Your character resisted some of the damage."
+                        Feed.Text = Feed.Text + "Enemy character resisted some of the damage."
                     ElseIf Enclass.Text = "Monk" Then
                         Enlife.Text = Enlife.Text + 1
-                        Feed.Text = Feed.Text + "Your character resisted some of the damage."
+                        Feed.Text = Feed.Text + "Enemy character resisted some of the damage."
                     End If
                 End If
                 If spell = 2 Then

@@ -101,7 +101,7 @@ Partial Public Class Form1
                 ' This shifts the picker 400 pixels to player 2's side. The matching shift back
                 ' after player 2's third pick restores the layout, so the two must be changed
                 ' together.
-                RaceDes1.Left = Race1.Left + 400
+                RaceDes1.Left = RaceDes1.Left + 400
                 Classdes1.Left = Classdes1.Left + 400
                 Class1.Left = Class1.Left + 400
                 Race1.Left = Race1.Left + 400
@@ -141,7 +141,7 @@ Partial Public Class Form1
                 Me.RaceDes1.Text = " "
                 Me.Classdes1.Text = " "
                 ' This undoes the 400 pixel shift made after player 1's third pick.
-                RaceDes1.Left = Race1.Left - 400
+                RaceDes1.Left = RaceDes1.Left - 400
                 Classdes1.Left = Classdes1.Left - 400
                 Class1.Left = Class1.Left - 400
                 Race1.Left = Race1.Left - 400

@@ -83,12 +83,13 @@ Public Class GameTests
     Public Sub TwoPlayerTeamsAreNamedPickedAndStartTheBattle()
         Using f = Open()
             Dim listLeft = f.Race1.Left
+            Dim descriptionLeft = f.RaceDes1.Left
             f.Player2.PerformClick()
             Assert.True(f.TextBox1.Visible AndAlso f.TextBox2.Visible AndAlso Not f.Race1.Visible)
             Assert.Equal("We're ready.", f.Player2.Text)
             TwoPlayer(f, "Orc Warrior", "Elf Monk", "Human Cleric")
             Assert.Equal("Bob, choose your first character.", f.ready2.Text)
-            Assert.Equal(listLeft + 400, f.Race1.Left)
+            Assert.Equal({listLeft + 400, descriptionLeft + 400}, {f.Race1.Left, f.RaceDes1.Left})
             For Each hero In {"Troll Wizard", "Naga Lich", "Ogre Paladin"}
                 Pick(f, hero)
                 f.ready2.PerformClick()
@@ -99,7 +100,7 @@ Public Class GameTests
             Assert.Equal({"Orc", "Warrior", "18", "8"}, {f.Hero1a.Text, f.Hero1b.Text, f.Life.Text, f.power.Text})
             Assert.Equal({"Troll", "Wizard", "8", "2"}, {f.EnRace.Text, f.Enclass.Text, f.Enlife.Text, f.Enpower.Text})
             Assert.Equal("The fight is about to begin. Ann picks first.", f.Feed.Text)
-            Assert.Equal(listLeft, f.Race1.Left)
+            Assert.Equal({listLeft, descriptionLeft}, {f.Race1.Left, f.RaceDes1.Left})
             Assert.True(f.at4.Visible AndAlso Not f.ready2.Visible AndAlso Not f.Race1.Visible)
         End Using
     End Sub

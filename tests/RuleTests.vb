@@ -56,6 +56,26 @@ Public Class RuleTests
         End Using
     End Sub
 
+    ' Against the computer, a tie between two Spellswords has both cast: each spell takes 2 from
+    ' the other or heals its caster 1, which gives one of four pairs of lives.
+    <Fact>
+    Public Sub VsComputerSpellswordsBothCastOnATie()
+        Using f = Open()
+            VsComputer(f, "Human Spellsword", "Human Spellsword", "Human Spellsword")
+            For i = 1 To 60
+                f.EnRace.Text = "Human"
+                f.Enclass.Text = "Spellsword"
+                f.Life.Text = "50"
+                f.Enlife.Text = "50"
+                Round(f, f.at1)
+                If f.Label2.Text <> "1" Then Continue For
+                Assert.Contains(f.Life.Text & " " & f.Enlife.Text, {"48 48", "50 49", "49 50", "51 51"})
+                Return
+            Next
+            Assert.Fail("No round was tied.")
+        End Using
+    End Sub
+
     <Fact>
     Public Sub VsComputerDeathsBringInTheNextFighters()
         Using f = Open()
