@@ -1,6 +1,6 @@
 ' Stand-in for the Windows Media Player ActiveX control, which cannot run here (no COM or
 ' ActiveX under Mono). It has only the members Form1 calls and keeps what Form1 hands them (the
-' modes given to setMode stand in Modes); it plays and fetches nothing.
+' modes given to setMode are kept in Modes); it plays and fetches nothing.
 Public Class AxWindowsMediaPlayer
     Inherits Control
     Implements ISupportInitialize
