@@ -83,17 +83,17 @@ tied:
 
         If Enclass.Text = "Spellsword" And Hero1b.Text <> "Spellsword" Then
             ' An enemy Spellsword casts alone only when the player is not also a Spellsword. When
-            ' both are, the player casts first in spellf.
-            GoTo spelld
+            ' both are, the player casts first in playerSpell.
+            GoTo enemySpell
         End If
 
         If Hero1b.Text = "Spellsword" Then
-            GoTo spellf
+            GoTo playerSpell
         Else
             GoTo out
         End If
 
-spellf:
+playerSpell:
         Randomize()
         ' Rnd returns at least 0 and less than 1, so this gives 1, 2 or 3 with equal chance.
         Dim spell As Integer = Int((3 * Rnd()) + 1)
@@ -152,17 +152,17 @@ spellf:
         ' Reached after an unresisted or healing player spell. The enemy Spellsword still gets its
         ' turn.
         If Enclass.Text = "Spellsword" Then
-            GoTo spelld
+            GoTo enemySpell
         Else
             GoTo out
         End If
 
 ' Enemy spells mirror the player's, except that the deck of cards is roll 3 here and the healing
 ' is roll 2.
-spelld: 'player alternate effects
+enemySpell: 'player alternate effects
         Randomize()
-        Dim spellg As Integer = Int((3 * Rnd()) + 1)
-        If spellg = 1 Then
+        Dim spell2 As Integer = Int((3 * Rnd()) + 1)
+        If spell2 = 1 Then
             Life.Text = Life.Text - 2
             Feed.Text = Feed.Text + TextBox2.Text + "'s character " + "shuffles their feet on carpet and creates a static shock."
             If Hero1a.Text = "Elf" And Hero1b.Text = "Monk" Then
@@ -184,14 +184,14 @@ spelld: 'player alternate effects
             End If
         End If
 
-        If spellg = 2 Then
+        If spell2 = 2 Then
             If Enclass.Text = "Spellsword" Then
                 Enlife.Text = Enlife.Text + 1
                 Feed.Text = Feed.Text + TextBox2.Text + "'s " + "character casts magic healing donut."
             End If
         End If
 
-        If spellg = 3 Then
+        If spell2 = 3 Then
             Life.Text = Life.Text - 2
             Feed.Text = Feed.Text + TextBox2.Text + "'s " + "character uses magic to create a deck of cards, then throws them at the enemy in anger when they forget how to do card tricks."
             If Hero1a.Text = "Elf" And Hero1b.Text = "Monk" Then

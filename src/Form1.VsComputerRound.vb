@@ -8,13 +8,13 @@ Partial Public Class Form1
         If Label1.Text = 1 And Label2.Text = 1 Then
             ' The first two tie cases jump into the third branch, so all three ties share one
             ' body.
-            GoTo xt
+            GoTo tied
         ElseIf Label1.Text = 2 And Label2.Text = 2 Then
-            GoTo xt
+            GoTo tied
         ElseIf Label1.Text = 3 And Label2.Text = 3 Then
-            GoTo xt
+            GoTo tied
 ' Assigning rather than appending starts a fresh feed for the round.
-xt:         Feed.Text = "The round is tied. "
+tied:       Feed.Text = "The round is tied. "
             If Enclass.Text = "Cleric" Then
                 ' Text plus a number is added numerically and stored back as text, so "10" becomes
                 ' "13".
@@ -116,13 +116,13 @@ xt:         Feed.Text = "The round is tied. "
                 End If
             End If
         ElseIf Label1.Text = 2 And Label2.Text = 1 Then
-            GoTo yu
+            GoTo ordered
         ElseIf Label1.Text = 3 And Label2.Text = 2 Then
-            GoTo yu
+            GoTo ordered
         ElseIf Label1.Text = 1 And Label2.Text = 3 Then
-            GoTo yu
+            GoTo ordered
 ' Both operands are text, and subtraction converts both to numbers, so "20" - "4" gives "16".
-yu:         Enlife.Text = Enlife.Text - power.Text
+ordered:    Enlife.Text = Enlife.Text - power.Text
             Feed.Text = "You hit the enemy. "
             If Hero1a.Text = "Vampire" Then
                 Life.Text = Life.Text + 3
@@ -135,12 +135,12 @@ yu:         Enlife.Text = Enlife.Text - power.Text
                 enpoisoned.Visible = True
             End If
         ElseIf Label1.Text = 1 And Label2.Text = 2 Then
-            GoTo ut
+            GoTo enord
         ElseIf Label1.Text = 2 And Label2.Text = 3 Then
-            GoTo ut
+            GoTo enord
         ElseIf Label1.Text = 3 And Label2.Text = 1 Then
-            GoTo ut
-ut:         Life.Text = Life.Text - Enpower.Text
+            GoTo enord
+enord:      Life.Text = Life.Text - Enpower.Text
             Feed.Text = "The enemy hits you. "
             If EnRace.Text = "Vampire" Then
                 Enlife.Text = Enlife.Text + 3
