@@ -373,7 +373,7 @@ Partial Public Class Form1
         Randomize()
         Dim x As Integer
         ' Rnd is in [0, 1), so 3 * Rnd + 1 lies in [1, 4) and Int gives 1, 2 or 3.
-        x = CInt(Int((3 * Rnd()) + 1))
+        x = Int((3 * Rnd()) + 1)
         ' The position of the attack buttons tells whose turn it is. Left of 400 means player 1,
         ' whose click moves them 500 right for player 2.
         If at2.Left < 400 Then
@@ -389,7 +389,7 @@ Partial Public Class Form1
 
             Randomize()
             Dim y As Integer
-            y = CInt(Int((3 * Rnd()) + 1))
+            y = Int((3 * Rnd()) + 1)
             Label2.Text = y
             ' Moving the buttons back 500 returns them to player 1's side before they are hidden
             ' and Timer1 is started.
